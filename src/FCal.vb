@@ -163,12 +163,12 @@ Public Class FCal
             Case 1
                 TbMM.Text = TbMM.Text & Num
                 TbAff.Text = TbHH.Text & TbSep.Text & TbMM.Text
-                TbAff.Select(TbAff.TextLength, -1)
+                TbAff.Select(TbAff.TextLength - 1, 1)
                 TbAff.Focus()
             Case 2
                 TbMM.Text = Mid(TbMM.Text, 1, Len(TbMM.Text) - 1) & Num
                 TbAff.Text = TbHH.Text & TbSep.Text & TbMM.Text
-                TbAff.Select(TbAff.TextLength, -1)
+                TbAff.Select(TbAff.TextLength - 1, 1)
                 TbAff.Focus()
         End Select
 
@@ -493,6 +493,7 @@ Public Class FCal
         MulDiv = False
         Temp = "-"
         BtIns.Enabled = False
+        Mef()
 
         If Flag Then
             If Durée <> "" Then LeTexte = LeTexte & Durée
@@ -529,6 +530,7 @@ Public Class FCal
         Temp = "x"
         BtIns.Enabled = False
         BtDurée.Enabled = False
+        Mef()
 
         If Flag Then
             Egale(Opt)
@@ -561,6 +563,7 @@ Public Class FCal
         Temp = "/"
         BtIns.Enabled = False
         BtDurée.Enabled = False
+        Mef()
 
         If Flag Then
             Egale(Opt)

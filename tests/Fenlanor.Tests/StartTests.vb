@@ -1,0 +1,66 @@
+''' <summary>Jobs 1, 2, 3 and 15: the start window, the trial, the activation key, the key generator.</summary>
+Public Class StartTests
+
+    <Fact>
+    Public Sub Start_window_shows_the_serial_number_and_counts_the_launch()
+        Dim Cle = Lancement(0)
+        Dim Serial As Long = Run(Function() New Global.Fenlanor.SecurityManager().GetSerial())
+        Assert.True(Serial > 0)
+        Assert.Equal(CStr(Serial), Run(Function() Cle.TbSN.Text))
+        Assert.Equal("Essai N°1 / 10", Run(Function() Cle.BtEssai.Text))
+        Assert.Equal("1", GetSetting("KLXL", "N°ESSAI", "Compteur"))
+    End Sub
+
+    <Fact>
+    Public Sub Trial_opens_the_calculator_up_to_launch_10_and_refuses_from_11()
+        Dim Cle = Lancement(9)
+        Run(Sub() Cle.BtEssai.PerformClick())
+        Assert.True(Run(Function() Forms.FCal.Visible AndAlso Not Cle.Visible))
+
+        Cle = Lancement(10)
+        Assert.Equal("Essais terminés!", Run(Function() Cle.BtEssai.Text))
+        Post(Sub() Cle.BtEssai.PerformClick())
+        Assert.Equal("Période d'essai terminée!", Boite())
+        Assert.False(Run(Function() Forms.FCal.Visible))
+        Assert.True(Run(Function() Cle.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub Activation_warns_on_a_missing_key_and_closes_after_the_third_failure()
+        Dim Cle = Lancement(0)
+        For Each Saisie In {"", "12a"}
+            Run(Sub() Cle.TbClé.Text = Saisie)
+            Post(Sub() Cle.BtActiv.PerformClick())
+            Assert.Equal("Saisir une clé d'activation!", Boite())
+        Next
+        For Essai = 1 To 3
+            Assert.True(Run(Function() Cle.Visible))
+            Run(Sub() Cle.TbClé.Text = "1")
+            Post(Sub() Cle.BtActiv.PerformClick())
+            Assert.Equal("Echec de l'activation!", Boite())
+        Next
+        Attendre(Function() Cle.IsDisposed, "start window closed")
+        Assert.False(Settings.Clé)
+    End Sub
+
+    <Fact>
+    Public Sub GenerateKey_gives_142_for_serial_4()
+        Assert.Equal(142L, New Global.Fenlanor.KeyGenerator().GenerateKey(4))
+    End Sub
+
+    <Fact>
+    Public Sub Program_starts_on_the_start_window()
+        Dim Exe As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Global.Fenlanor.FClé).Assembly.Location), "Fenlanor.exe")
+        Using Programme = Process.Start("mono", """" & Exe & """")
+            Try
+                Dim Recherche = Process.Start(New ProcessStartInfo("xdotool", "search --sync --name ""d'activation FENLANOR""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Assert.True(Recherche.WaitForExit(60000))
+                Assert.NotEqual("", Recherche.StandardOutput.ReadToEnd().Trim())
+                Assert.False(Programme.HasExited)
+            Finally
+                Programme.Kill()
+            End Try
+        End Using
+    End Sub
+
+End Class

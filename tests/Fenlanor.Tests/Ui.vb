@@ -1,0 +1,159 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Test helpers: the program's forms live on one UI thread, as in the program; tests act on them
+''' through Run (waits) or Post (for a click that opens a modal window), and answer message boxes.
+''' </summary>
+Module Ui
+
+    Private Hote As Form
+    Private Erreur As Exception
+    Private ReadOnly Fil As New Lazy(Of Form)(AddressOf Demarrer)
+
+    Private Function Demarrer() As Form
+        Dim Pret As New Threading.ManualResetEvent(False)
+        Dim Boucle As New Threading.Thread(
+            Sub()
+                Hote = New Form
+                Hote.Handle.ToInt64()
+                AddHandler Application.ThreadException, Sub(s, e) Erreur = e.Exception
+                Pret.Set()
+                Application.Run()
+            End Sub)
+        Boucle.SetApartmentState(Threading.ApartmentState.STA)
+        Boucle.IsBackground = True
+        Boucle.Start()
+        Pret.WaitOne()
+        Return Hote
+    End Function
+
+    Public ReadOnly Property Forms As Global.Fenlanor.My.MyProject.MyForms
+        Get
+            Return Global.Fenlanor.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public ReadOnly Property Settings As Global.Fenlanor.My.MySettings
+        Get
+            Return Global.Fenlanor.My.MySettings.Default
+        End Get
+    End Property
+
+    Sub Run(ByVal Action As Action)
+        Fil.Value.Invoke(Action)
+    End Sub
+
+    Function Run(Of T)(ByVal Fonction As Func(Of T)) As T
+        Return CType(Fil.Value.Invoke(Fonction), T)
+    End Function
+
+    ''' <summary>Starts the action on the UI thread and returns at once; its error fails the next wait.</summary>
+    Sub Post(ByVal Action As Action)
+        Fil.Value.BeginInvoke(CType(Sub()
+                                        Try
+                                            Action()
+                                        Catch ex As Exception
+                                            Erreur = ex
+                                        End Try
+                                    End Sub, Action))
+    End Sub
+
+    Sub Attendre(ByVal Condition As Func(Of Boolean), ByVal Quoi As String)
+        Dim Fin As Date = Now.AddSeconds(20)
+        Do Until Run(Condition)
+            If Erreur IsNot Nothing Then Throw New Exception(Quoi, Erreur)
+            If Now > Fin Then Throw New TimeoutException(Quoi)
+            Threading.Thread.Sleep(50)
+        Loop
+    End Sub
+
+    ''' <summary>The visible window of that class, if one is open.</summary>
+    Function Fenetre(ByVal Classe As String) As Form
+        Return Run(Function() Trouver(Classe))
+    End Function
+
+    Private Function Trouver(ByVal Classe As String) As Form
+        Return Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.GetType().Name = Classe AndAlso f.Visible)
+    End Function
+
+    ''' <summary>Waits for a message box, answers it and returns its text.</summary>
+    Function Boite(Optional ByVal Reponse As DialogResult = DialogResult.OK) As String
+        Attendre(Function() Fenetre("MessageBoxForm") IsNot Nothing, "message box")
+        Dim Texte As String = Run(
+            Function()
+                Dim f As Form = Trouver("MessageBoxForm")
+                Dim Message As String = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                f.DialogResult = Reponse
+                Return Message
+            End Function)
+        Attendre(Function() Fenetre("MessageBoxForm") Is Nothing, "message box closed")
+        Return Texte
+    End Function
+
+    ''' <summary>A click on a control that has no PerformClick (picture boxes).</summary>
+    Sub Clic(ByVal Controle As Control)
+        Controle.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Controle, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Clicks each button in turn, as a user on the calculator's keys.</summary>
+    Sub Touches(ByVal ParamArray Boutons() As Button)
+        Run(Sub()
+                For Each b In Boutons
+                    b.PerformClick()
+                Next
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Closes every window a test left open and drops the default instances, so the next test
+    ''' starts as a new launch: French, no log, no key, and this launch's trial counter.
+    ''' </summary>
+    Sub Nouveau(Optional ByVal Compteur As Integer = 0)
+        Dim Modale As Func(Of Form) = Function() Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal)
+        Do While Run(Modale) IsNot Nothing
+            Run(Sub() Modale.Invoke().DialogResult = DialogResult.Cancel)
+            Threading.Thread.Sleep(100)
+        Loop
+        Erreur = Nothing
+        Run(Sub()
+                Forms.FCal = Nothing
+                Forms.FClé = Nothing
+                Forms.FFichier = Nothing
+                Forms.FImp = Nothing
+                Forms.FLang = Nothing
+                Forms.FTemps = Nothing
+                Forms.FTitre = Nothing
+                Settings.Langue = 0
+                Settings.Log = False
+                Settings.Clé = False
+            End Sub)
+        SaveSetting("KLXL", "N°ESSAI", "Compteur", Compteur)
+    End Sub
+
+    ''' <summary>A new launch: the start window opens with that trial counter before this launch.</summary>
+    Function Lancement(Optional ByVal Compteur As Integer = 0) As Global.Fenlanor.FClé
+        Nouveau(Compteur)
+        Return Run(Function()
+                       Forms.FClé.Show()
+                       Return Forms.FClé
+                   End Function)
+    End Function
+
+    ''' <summary>A new launch whose trial button opens the calculator, as a user does.</summary>
+    Function Calculatrice() As Global.Fenlanor.FCal
+        Dim Cle = Lancement()
+        Return Run(Function()
+                       Cle.BtEssai.PerformClick()
+                       Forms.FCal.Activate()
+                       Return Forms.FCal
+                   End Function)
+    End Function
+
+    ''' <summary>Keys pressed on the real keyboard of the display (xdotool key names).</summary>
+    Sub Clavier(ByVal Touches As String)
+        Using Frappe = Process.Start("xdotool", "key --delay 50 " & Touches)
+            Frappe.WaitForExit()
+        End Using
+    End Sub
+
+End Module
