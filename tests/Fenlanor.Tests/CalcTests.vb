@@ -75,7 +75,7 @@ Public Class CalcTests
             Assert.Single(Lignes(Cal))
             Post(Sub() .BtClear.PerformClick())
             Boite(DialogResult.Yes)
-            Assert.Empty(Lignes(Cal))
+            Attendre(Function() .LbList.Items.Count = 0, "list cleared")
         End With
     End Sub
 

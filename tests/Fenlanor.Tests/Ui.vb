@@ -27,9 +27,10 @@ Module Ui
         Return Hote
     End Function
 
+    ''' <summary>The UI thread's default form instances (My.Forms keeps one set per thread).</summary>
     Public ReadOnly Property Forms As Global.Fenlanor.My.MyProject.MyForms
         Get
-            Return Global.Fenlanor.My.MyProject.Forms
+            Return Run(Function() Global.Fenlanor.My.MyProject.Forms)
         End Get
     End Property
 
@@ -109,11 +110,12 @@ Module Ui
     ''' starts as a new launch: French, no log, no key, and this launch's trial counter.
     ''' </summary>
     Sub Nouveau(Optional ByVal Compteur As Integer = 0)
-        Dim Modale As Func(Of Form) = Function() Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal)
-        Do While Run(Modale) IsNot Nothing
+        Dim Modale As Func(Of Form) = Function() Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+        For i = 1 To 20
+            If Run(Modale) Is Nothing Then Exit For
             Run(Sub() Modale.Invoke().DialogResult = DialogResult.Cancel)
-            Threading.Thread.Sleep(100)
-        Loop
+            Threading.Thread.Sleep(200)
+        Next
         Erreur = Nothing
         Run(Sub()
                 Forms.FCal = Nothing

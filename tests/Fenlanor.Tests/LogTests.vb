@@ -1,0 +1,71 @@
+''' <summary>Job 11: the log file chosen in FFichier and what the calculator appends to it.</summary>
+Public Class LogTests
+
+    Private Function Fichier(ByVal Cal As Global.Fenlanor.FCal) As Global.Fenlanor.FFichier
+        Post(Sub() Clic(Cal.CbLog))
+        Attendre(Function() Fenetre("FFichier") IsNot Nothing, "log file window")
+        Return Forms.FFichier
+    End Function
+
+    ''' <summary>A path in a new folder, written with backslashes as FFichier splits it.</summary>
+    Private Function Chemin() As String
+        Return IO.Path.Combine(IO.Path.GetTempPath(), "fenlanor-" & Guid.NewGuid().ToString("N"), "logs", "res.txt")
+    End Function
+
+    <Fact>
+    Public Sub Log_file_and_folder_are_created_after_Yes_and_receive_results_and_titles()
+        Dim Journal = Chemin()
+        Dim Cal = Calculatrice()
+        With Fichier(Cal)
+            Run(Sub() .TbChem.Text = Journal.Replace("/", "\"))
+            Post(Sub() .BtOk.PerformClick())
+            Assert.StartsWith("Le fichier sous ", Boite(DialogResult.Yes))
+        End With
+        Attendre(Function() Fenetre("FFichier") Is Nothing, "log file window closed")
+        Assert.True(Settings.Log)
+        Touches(Cal.Bt1, Cal.BtPlus, Cal.Bt2, Cal.BtEgale)
+        Post(Sub() Cal.BtIns.PerformClick())
+        Attendre(Function() Fenetre("FTitre") IsNot Nothing, "title window")
+        Run(Sub()
+                Forms.FTitre.TbTitre.Text = "Fin"
+                Forms.FTitre.BtOk.PerformClick()
+            End Sub)
+        Assert.Equal({"01h00 + 02h00 = 03h00", "Fin"}, IO.File.ReadAllLines(Journal).Skip(1))
+    End Sub
+
+    <Fact>
+    Public Sub Existing_file_is_used_at_once_while_No_and_Annuler_leave_logging_off()
+        Dim Journal = Chemin()
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Journal))
+        IO.File.WriteAllText(Journal, "")
+        Dim Cal = Calculatrice()
+        With Fichier(Cal)
+            Run(Sub()
+                    .TbChem.Text = Journal
+                    .BtOk.PerformClick()
+                End Sub)
+        End With
+        Assert.True(Settings.Log)
+        Run(Sub() Clic(Cal.CbLog))
+        Assert.False(Settings.Log)
+
+        With Fichier(Cal)
+            Run(Sub() .TbChem.Text = Journal & ".absent")
+            Post(Sub() .BtOk.PerformClick())
+            Boite(DialogResult.No)
+        End With
+        Attendre(Function() Fenetre("FFichier") Is Nothing, "log file window closed")
+        Assert.False(Settings.Log Or Run(Function() Cal.CbLog.Checked))
+        Assert.False(IO.File.Exists(Journal & ".absent"))
+
+        With Fichier(Cal)
+            Post(Sub() Clic(.PbFic))
+            Attendre(Function() Fenetre("DialogForm") IsNot Nothing, "browse dialog")
+            Run(Sub() Fenetre("DialogForm").DialogResult = DialogResult.Cancel)
+            Attendre(Function() Fenetre("DialogForm") Is Nothing, "browse dialog closed")
+            Run(Sub() .BtNul.PerformClick())
+        End With
+        Assert.False(Settings.Log Or Run(Function() Cal.CbLog.Checked))
+    End Sub
+
+End Class
