@@ -1,10 +1,6 @@
 ''' <summary>Jobs 6, 7 and 8: the calculator's keys, its two modes and its editing keys.</summary>
 Public Class CalcTests
 
-    Private Function Lignes(ByVal Cal As Global.Fenlanor.FCal) As String()
-        Return Run(Function() Cal.LbList.Items.Cast(Of String).ToArray())
-    End Function
-
     <Fact>
     Public Sub Time_keys_list_the_operation_with_hundredths_and_minutes()
         Dim Cal = Calculatrice()

@@ -1,10 +1,6 @@
 ''' <summary>Jobs 9, 10, 13 and 14: the duration and title windows, information, quitting.</summary>
 Public Class DialogTests
 
-    Private Function Lignes(ByVal Cal As Global.Fenlanor.FCal) As String()
-        Return Run(Function() Cal.LbList.Items.Cast(Of String).ToArray())
-    End Function
-
     Private Function Durée(ByVal Cal As Global.Fenlanor.FCal) As Global.Fenlanor.FTemps
         Post(Sub() Cal.BtDurée.PerformClick())
         Attendre(Function() Fenetre("FTemps") IsNot Nothing, "duration window")

@@ -2,6 +2,7 @@
 Public Class LogTests
 
     Private Function Fichier(ByVal Cal As Global.Fenlanor.FCal) As Global.Fenlanor.FFichier
+        Fini()
         Post(Sub() Clic(Cal.CbLog))
         Attendre(Function() Fenetre("FFichier") IsNot Nothing, "log file window")
         Return Forms.FFichier
@@ -60,9 +61,7 @@ Public Class LogTests
 
         With Fichier(Cal)
             Post(Sub() Clic(.PbFic))
-            Attendre(Function() Fenetre("DialogForm") IsNot Nothing, "browse dialog")
-            Run(Sub() Fenetre("DialogForm").DialogResult = DialogResult.Cancel)
-            Attendre(Function() Fenetre("DialogForm") Is Nothing, "browse dialog closed")
+            Repondre("DialogForm", DialogResult.Cancel)
             Run(Sub() .BtNul.PerformClick())
         End With
         Assert.False(Settings.Log Or Run(Function() Cal.CbLog.Checked))

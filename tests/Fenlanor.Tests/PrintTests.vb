@@ -13,8 +13,8 @@ Public Class PrintTests
         Dim Avant = If(IO.Directory.Exists(Dossier), IO.Directory.GetFiles(Dossier, "*.pdf"), {})
         Dim Cal = Calculatrice()
         Touches(Cal.Bt1, Cal.BtPlus, Cal.Bt2, Cal.BtEgale, Cal.Bt4, Cal.BtMulti, Cal.Bt3, Cal.BtEgale, Cal.Bt9, Cal.BtMoins, Cal.Bt5, Cal.BtEgale)
-        Dim Lignes = Run(Function() Cal.LbList.Items.Cast(Of String).ToArray())
-        Assert.Equal(3, Lignes.Length)
+        Dim Liste = Lignes(Cal)
+        Assert.Equal(3, Liste.Length)
         Dim Imp = Impression(Cal)
         Post(Sub() Imp.BtImp.PerformClick())
         Attendre(Function() Fenetre("FImp") Is Nothing, "print window closed")
@@ -31,7 +31,7 @@ Public Class PrintTests
         Dim Texte As String = Lecture.StandardOutput.ReadToEnd()
         Lecture.WaitForExit()
         Dim Position As Integer = -1
-        For Each Ligne In Lignes
+        For Each Ligne In Liste
             Dim Ici As Integer = Texte.IndexOf(Ligne, Position + 1)
             Assert.True(Ici > Position, Ligne & " in " & Texte)
             Position = Ici
@@ -45,9 +45,7 @@ Public Class PrintTests
         Dim Imprimante As String = Run(Function() Imp.PrintDoc.PrinterSettings.PrinterName)
         For Each Bouton In {Imp.BtChoixImp, Imp.BtPolice}
             Post(Sub() Bouton.PerformClick())
-            Attendre(Function() Fenetre("DialogForm") IsNot Nothing, Bouton.Name & " dialog")
-            Run(Sub() Fenetre("DialogForm").DialogResult = DialogResult.Cancel)
-            Attendre(Function() Fenetre("DialogForm") Is Nothing, Bouton.Name & " dialog closed")
+            Repondre("DialogForm", DialogResult.Cancel)
         Next
         Assert.Equal(Imprimante, Run(Function() Imp.PrintDoc.PrinterSettings.PrinterName))
         Run(Sub() Imp.BtNul.PerformClick())

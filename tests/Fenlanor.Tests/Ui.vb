@@ -8,6 +8,7 @@ Module Ui
 
     Private Hote As Form
     Private Erreur As Exception
+    Private EnCours As Integer
     Private ReadOnly Fil As New Lazy(Of Form)(AddressOf Demarrer)
 
     Private Function Demarrer() As Form
@@ -50,13 +51,21 @@ Module Ui
 
     ''' <summary>Starts the action on the UI thread and returns at once; its error fails the next wait.</summary>
     Sub Post(ByVal Action As Action)
+        Threading.Interlocked.Increment(EnCours)
         Fil.Value.BeginInvoke(CType(Sub()
                                         Try
                                             Action()
                                         Catch ex As Exception
                                             Erreur = ex
+                                        Finally
+                                            Threading.Interlocked.Decrement(EnCours)
                                         End Try
                                     End Sub, Action))
+    End Sub
+
+    ''' <summary>Waits until every posted action, and the modal window it opened, has ended.</summary>
+    Sub Fini()
+        Attendre(Function() Threading.Interlocked.Add(EnCours, 0) = 0, "posted actions ended")
     End Sub
 
     Sub Attendre(ByVal Condition As Func(Of Boolean), ByVal Quoi As String)
@@ -77,24 +86,38 @@ Module Ui
         Return Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.GetType().Name = Classe AndAlso f.Visible)
     End Function
 
-    ''' <summary>Waits for a message box, answers it and returns its text.</summary>
-    Function Boite(Optional ByVal Reponse As DialogResult = DialogResult.OK) As String
-        Attendre(Function() Fenetre("MessageBoxForm") IsNot Nothing, "message box")
+    ''' <summary>
+    ''' Answers the modal window of that class that the last Post opened, waits until that Post's
+    ''' action has ended, and returns the window's message (its title when it has none).
+    ''' </summary>
+    Function Repondre(ByVal Classe As String, ByVal Reponse As DialogResult) As String
+        Attendre(Function() Trouver(Classe) IsNot Nothing, Classe)
+        Dim Avant As Integer = Threading.Interlocked.Add(EnCours, 0)
         Dim Texte As String = Run(
             Function()
-                Dim f As Form = Trouver("MessageBoxForm")
-                Dim Message As String = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                Dim f As Form = Trouver(Classe)
+                Dim Champ = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Dim Message As String = If(Champ Is Nothing, f.Text, Champ.GetValue(f))
                 f.DialogResult = Reponse
                 Return Message
             End Function)
-        Attendre(Function() Fenetre("MessageBoxForm") Is Nothing, "message box closed")
+        Attendre(Function() Threading.Interlocked.Add(EnCours, 0) < Avant, Classe & " answered")
         Return Texte
+    End Function
+
+    Function Boite(Optional ByVal Reponse As DialogResult = DialogResult.OK) As String
+        Return Repondre("MessageBoxForm", Reponse)
     End Function
 
     ''' <summary>A click on a control that has no PerformClick (picture boxes).</summary>
     Sub Clic(ByVal Controle As Control)
         Controle.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Controle, {EventArgs.Empty})
     End Sub
+
+    ''' <summary>The lines of the calculator's list.</summary>
+    Function Lignes(ByVal Cal As Global.Fenlanor.FCal) As String()
+        Return Run(Function() Cal.LbList.Items.Cast(Of String).ToArray())
+    End Function
 
     ''' <summary>Clicks each button in turn, as a user on the calculator's keys.</summary>
     Sub Touches(ByVal ParamArray Boutons() As Button)
@@ -117,6 +140,7 @@ Module Ui
             Threading.Thread.Sleep(200)
         Next
         Erreur = Nothing
+        Fini()
         Run(Sub()
                 Forms.FCal = Nothing
                 Forms.FClé = Nothing
