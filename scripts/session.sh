@@ -4,9 +4,9 @@
 export LANG=en_GB.UTF-8 MONO_IOMAP=all
 if [ -z "${DISPLAY:-}" ]; then
   export DISPLAY=:99
-  if ! [ -e /tmp/.X11-unix/X99 ]; then
+  if ! xdotool getdisplaygeometry >/dev/null 2>&1; then
     Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &
-    for i in $(seq 50); do [ -e /tmp/.X11-unix/X99 ] && break; sleep 0.1; done
+    for i in $(seq 50); do xdotool getdisplaygeometry >/dev/null 2>&1 && break; sleep 0.1; done
   fi
   pgrep -x openbox >/dev/null || { openbox >/dev/null 2>&1 & sleep 1; }
 fi
