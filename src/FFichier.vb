@@ -85,6 +85,7 @@ Public Class FFichier
                 My.Settings.Log = False
             End If
         Else
+            My.Settings.FicLog = TbChem.Text
             My.Settings.Log = True
         End If
         FCal.TbAff.Focus()

@@ -39,7 +39,10 @@ Public Class LogTests
         Dim Journal = Chemin()
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Journal))
         IO.File.WriteAllText(Journal, "")
+        Dim Autre = Journal & ".autre"
+        IO.File.WriteAllText(Autre, "")
         Dim Cal = Calculatrice()
+        Settings.FicLog = Autre
         With Fichier(Cal)
             Run(Sub()
                     .TbChem.Text = Journal
@@ -47,6 +50,9 @@ Public Class LogTests
                 End Sub)
         End With
         Assert.True(Settings.Log)
+        Touches(Cal.Bt1, Cal.BtPlus, Cal.Bt1, Cal.BtEgale)
+        Assert.Equal({"01h00 + 01h00 = 02h00"}, IO.File.ReadAllLines(Journal))
+        Assert.Equal("", IO.File.ReadAllText(Autre))
         Run(Sub() Clic(Cal.CbLog))
         Assert.False(Settings.Log)
 
