@@ -8,7 +8,7 @@ Public Class LogTests
         Return Forms.FFichier
     End Function
 
-    ''' <summary>A path in a new folder, written with backslashes as FFichier splits it.</summary>
+    ''' <summary>A file path in a new folder; a test that wants FFichier to create the folder writes it with backslashes.</summary>
     Private Function Chemin() As String
         Return IO.Path.Combine(IO.Path.GetTempPath(), "fenlanor-" & Guid.NewGuid().ToString("N"), "logs", "res.txt")
     End Function

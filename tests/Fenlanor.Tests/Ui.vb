@@ -109,7 +109,7 @@ Module Ui
         Return Repondre("MessageBoxForm", Reponse)
     End Function
 
-    ''' <summary>A click on a control that has no PerformClick (picture boxes).</summary>
+    ''' <summary>A click on a control that has no PerformClick (picture boxes, check boxes).</summary>
     Sub Clic(ByVal Controle As Control)
         Controle.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Controle, {EventArgs.Empty})
     End Sub
