@@ -27,7 +27,7 @@ Public Class PrintTests
         Loop
         Assert.Single(Nouveaux)
         Threading.Thread.Sleep(1000)
-        Dim Lecture = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & Nouveaux(0) & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim Lecture = Diagnostics.Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & Nouveaux(0) & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim Texte As String = Lecture.StandardOutput.ReadToEnd()
         Lecture.WaitForExit()
         Dim Position As Integer = -1

@@ -1,4 +1,4 @@
-''' <summary>Jobs 1, 2, 3 and 15: the start window, the trial, the activation key, the key generator.</summary>
+''' <summary>Jobs 1, 2, 3, 5 and 15: the start window, the trial, the activation key, the links, the key generator.</summary>
 Public Class StartTests
 
     <Fact>
@@ -44,6 +44,29 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub Key_request_and_site_link_hand_their_address_to_xdg_open()
+        ' A recording xdg-open, first on PATH, appends each address it is given to a file.
+        Dim Dossier = IO.Path.Combine(IO.Path.GetTempPath(), "fenlanor-" & Guid.NewGuid().ToString("N"))
+        Dim Liste = IO.Path.Combine(Dossier, "adresses")
+        IO.Directory.CreateDirectory(Dossier)
+        IO.File.WriteAllText(IO.Path.Combine(Dossier, "xdg-open"), "#!/bin/sh" & vbLf & "printf '%s\n' ""$1"" >> '" & Liste & "'" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x """ & IO.Path.Combine(Dossier, "xdg-open") & """").WaitForExit()
+        Dim Chemins = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Dossier & ":" & Chemins)
+        Try
+            Dim Cle = Lancement(0)
+            Run(Sub() Cle.BtClé.PerformClick())
+            Attendre(Function() IO.File.Exists(Liste), "key request handed over")
+            Run(Sub() Clic(Cle.LabSite))
+            Attendre(Function() IO.File.ReadAllLines(Liste).Length = 2, "site handed over")
+            Assert.Equal({"mailto:contact@vendor.example?subject=Clé d'activation Calculatrice FENLANOR V1.1&body=Demande clé d'activation pour N° de série : " & Run(Function() Cle.TbSN.Text),
+                          "http://www.vendor.example"}, IO.File.ReadAllLines(Liste))
+        Finally
+            Environment.SetEnvironmentVariable("PATH", Chemins)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub GenerateKey_gives_142_for_serial_4()
         Assert.Equal(142L, New Global.Fenlanor.KeyGenerator().GenerateKey(4))
     End Sub
@@ -51,9 +74,9 @@ Public Class StartTests
     <Fact>
     Public Sub Program_starts_on_the_start_window()
         Dim Exe As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Global.Fenlanor.FClé).Assembly.Location), "Fenlanor.exe")
-        Using Programme = Process.Start("mono", """" & Exe & """")
+        Using Programme = Diagnostics.Process.Start("mono", """" & Exe & """")
             Try
-                Dim Recherche = Process.Start(New ProcessStartInfo("xdotool", "search --sync --name ""d'activation FENLANOR""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim Recherche = Diagnostics.Process.Start(New ProcessStartInfo("xdotool", "search --sync --name ""d'activation FENLANOR""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                 Assert.True(Recherche.WaitForExit(60000))
                 Assert.NotEqual("", Recherche.StandardOutput.ReadToEnd().Trim())
                 Assert.False(Programme.HasExited)

@@ -109,7 +109,7 @@ Module Ui
         Return Repondre("MessageBoxForm", Reponse)
     End Function
 
-    ''' <summary>A click on a control that has no PerformClick (picture boxes, check boxes).</summary>
+    ''' <summary>A click on a control that has no PerformClick (picture boxes, check boxes, labels).</summary>
     Sub Clic(ByVal Controle As Control)
         Controle.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Controle, {EventArgs.Empty})
     End Sub
@@ -177,7 +177,7 @@ Module Ui
 
     ''' <summary>Keys pressed on the real keyboard of the display (xdotool key names).</summary>
     Sub Clavier(ByVal Touches As String)
-        Using Frappe = Process.Start("xdotool", "key --delay 50 " & Touches)
+        Using Frappe = Diagnostics.Process.Start("xdotool", "key --delay 50 " & Touches)
             Frappe.WaitForExit()
         End Using
     End Sub
