@@ -48,9 +48,10 @@ Public Class StartTests
         ' A recording xdg-open, first on PATH, appends each address it is given to a file.
         Dim Dossier = IO.Path.Combine(IO.Path.GetTempPath(), "fenlanor-" & Guid.NewGuid().ToString("N"))
         Dim Liste = IO.Path.Combine(Dossier, "adresses")
+        Dim Script = IO.Path.Combine(Dossier, "xdg-open")
         IO.Directory.CreateDirectory(Dossier)
-        IO.File.WriteAllText(IO.Path.Combine(Dossier, "xdg-open"), "#!/bin/sh" & vbLf & "printf '%s\n' ""$1"" >> '" & Liste & "'" & vbLf)
-        Diagnostics.Process.Start("chmod", "+x """ & IO.Path.Combine(Dossier, "xdg-open") & """").WaitForExit()
+        IO.File.WriteAllText(Script, "#!/bin/sh" & vbLf & "printf '%s\n' ""$1"" >> '" & Liste & "'" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x """ & Script & """").WaitForExit()
         Dim Chemins = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", Dossier & ":" & Chemins)
         Try
