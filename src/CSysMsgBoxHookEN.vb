@@ -25,6 +25,8 @@ Public Class CSysMsgBoxHookEN
 	Private Const BUT_NO As String = "NO"
 
 	Private _hook As IntPtr
+	' Holds the callback for as long as the hook may call it, so the collector does not free it.
+	Private _proc As HookProc
 
 	<DllImport("user32.dll", EntryPoint:="SetWindowsHookEx", CharSet:=CharSet.Auto)>
 	Private Shared Function SetWindowsHookEx(ByVal idHook As Integer, ByVal lpfn As HookProc, ByVal hInstance As IntPtr, ByVal threadId As Integer) As IntPtr
@@ -45,7 +47,8 @@ Public Class CSysMsgBoxHookEN
 	Public Sub HookDialog()
 		' Removes any earlier hook first, so one instance holds only one hook.
 		UnHookDialog()
-		_hook = SetWindowsHookEx(WH_CBT, AddressOf DialogHookProc, IntPtr.Zero, AppDomain.GetCurrentThreadId)
+		_proc = AddressOf DialogHookProc
+		_hook = SetWindowsHookEx(WH_CBT, _proc, IntPtr.Zero, AppDomain.GetCurrentThreadId)
 	End Sub
 
 	Public Sub UnHookDialog()

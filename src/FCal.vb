@@ -176,8 +176,9 @@ Public Class FCal
 
     Private Sub BtSep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtSep.Click
         If MulDiv Or Deci Then
-            ' Only one comma is allowed. An empty entry starts with "0", so ",5" becomes "0,5".
-            If InStr(TbAff.Text, ",") = 0 Then
+            ' Only one decimal mark is allowed, a comma or the dot it became. An empty entry starts
+            ' with "0", so ",5" becomes "0,5".
+            If InStr(Saisie, ",") = 0 And InStr(Saisie, ".") = 0 Then
                 If Saisie = "" Then Saisie = "0"
                 Saisie = Saisie & ","
                 TbAff.Text = Saisie
@@ -438,15 +439,16 @@ Public Class FCal
     End Sub
 
     Public Sub Mef()
-        ' This pads a single minute digit ("1h3" becomes "1h30") and completes a trailing comma
-        ' ("2," becomes "2,0") before the value is read.
+        ' This pads a single minute digit ("1h3" becomes "1h30", and "-1h3" keeps its sign) and
+        ' completes a trailing comma ("2," becomes "2.0", read with a dot like every entry) before
+        ' the value is read.
         If Len(TbMM.Text) = 1 Then
             TbMM.Text = TbMM.Text & "0"
-            TbAff.Text = TbHH.Text & TbSep.Text & TbMM.Text
+            TbAff.Text = TbAff.Text & "0"
         End If
 
         If Strings.Right(TbAff.Text, 1) = "," Then
-            TbAff.Text = TbAff.Text & "0"
+            TbAff.Text = Replace(TbAff.Text, ",", ".") & "0"
         End If
     End Sub
 

@@ -67,7 +67,8 @@ Public Class FFichier
                 Repertoire = Split(TbChem.Text, "\")
                 ' The loop stops before the last part, so only the folder is rebuilt, e.g.
                 ' "C:\Logs\res.txt" gives "C:\Logs". With no backslash the loop does not run and
-                ' LeChemin keeps the value loaded from the settings.
+                ' LeChemin stays the current folder, where the file is written.
+                LeChemin = CurDir()
                 For I = 0 To UBound(Repertoire) - 1
                     If I = 0 Then LeChemin = Repertoire(I) Else LeChemin = LeChemin & "\" & Repertoire(I)
                 Next

@@ -2,7 +2,8 @@ Public Class FTemps
 
     ''' <summary>
     ''' Both tabs share these two values, and whichever time field was validated last sets them.
-    ''' They change only when a field is validated, as focus leaves it.
+    ''' They change only when a field is validated, as focus leaves it. The Dates tab's line takes
+    ''' its times from DateDeb and DateFin instead.
     ''' </summary>
     Dim HeureDebut, Heurefin As Double
     Dim DateDeb, DateFin As Date
@@ -51,24 +52,25 @@ Public Class FTemps
         Me.Close()
     End Sub
 
-    Private Sub HeureDebutMask_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HeureDebutMask.Click
-        ' Hiding the result and disabling Ok forces = to be pressed again, so a duration for
-        ' earlier entries cannot be confirmed.
+    Private Sub HeureDebutMask_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HeureDebutMask.Click, HeureDebutMask.TextChanged
+        ' Hiding the result and disabling Ok on a click or on any change of the time, also one
+        ' typed after Tab, forces = to be pressed again, so a duration for earlier entries cannot be
+        ' confirmed.
         Lab24h.Visible = False
         LabDurée.Visible = False
         BtOk.Enabled = False
     End Sub
-    Private Sub HeureFinMask_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HeureFinMask.Click
+    Private Sub HeureFinMask_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HeureFinMask.Click, HeureFinMask.TextChanged
         Lab24h.Visible = False
         LabDurée.Visible = False
         BtOk.Enabled = False
     End Sub
-    Private Sub HeureDebutMaskDH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HeureDebutMaskDH.Click
+    Private Sub HeureDebutMaskDH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HeureDebutMaskDH.Click, HeureDebutMaskDH.TextChanged
         ' Ok stays disabled until = recomputes the duration for the new entries.
         LabDuréeDH.Visible = False
         BtOkDH.Enabled = False
     End Sub
-    Private Sub HeureFinMaskDH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HeureFinMaskDH.Click
+    Private Sub HeureFinMaskDH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HeureFinMaskDH.Click, HeureFinMaskDH.TextChanged
         LabDuréeDH.Visible = False
         BtOkDH.Enabled = False
     End Sub
@@ -189,7 +191,9 @@ Public Class FTemps
         Lab24h.Visible = False
         LabDurée.Visible = True
         ' An end at or before the start counts as the next day: 22:00 to 02:00 gives 26 − 22 = 4,
-        ' shown as 04h00, and equal times give 24h00.
+        ' shown as 04h00, and equal times give 24h00. An end that still carries the 24 added by an
+        ' earlier = goes back to the time typed first, so a new start is compared with it.
+        If Heurefin > 24 Then Heurefin = Heurefin - 24
         If Heurefin <= HeureDebut Then
             ' Heurefin keeps the added 24, so the line built in BtOk_Click shows such an end as
             ' 26h00.
@@ -205,8 +209,8 @@ Public Class FTemps
     Private Sub BtEgaleDH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtEgaleDH.Click
         DateDeb = DTP1.Value
         DateFin = DTP2.Value
-        Me.DateDeb = Date.Parse(DateDeb.Day & "/" & DateDeb.Month & "/" & DateDeb.Year) & " " & FormatDateTime(HeureDebutMaskDH.Text, DateFormat.GeneralDate)
-        Me.DateFin = Date.Parse(DateFin.Day & "/" & DateFin.Month & "/" & DateFin.Year) & " " & FormatDateTime(HeureFinMaskDH.Text, DateFormat.GeneralDate)
+        Me.DateDeb = DateDeb.Date & " " & FormatDateTime(HeureDebutMaskDH.Text, DateFormat.GeneralDate)
+        Me.DateFin = DateFin.Date & " " & FormatDateTime(HeureFinMaskDH.Text, DateFormat.GeneralDate)
         Dim Diff As Double = DateDiff("n", DateDeb, DateFin)
         LabDuréeDH.Visible = True
         ' DateDiff counts whole minutes, and Math.Abs makes the order of the two dates irrelevant.
@@ -232,7 +236,7 @@ Public Class FTemps
 
     Private Sub BtOkDH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtOkDH.Click
         FCal.TbAff.Text = Résultat
-        Me.Résultat = "[" & FormatDateTime(DateDeb, DateFormat.ShortDate) & " " & ConvHHMM(HeureDebut) & "=>" & FormatDateTime(DateFin, DateFormat.ShortDate) & " " & ConvHHMM(Heurefin) & "=" & Résultat & "]"
+        Me.Résultat = "[" & FormatDateTime(DateDeb, DateFormat.ShortDate) & " " & ConvHHMM(DateDeb.TimeOfDay.TotalHours) & "=>" & FormatDateTime(DateFin, DateFormat.ShortDate) & " " & ConvHHMM(DateFin.TimeOfDay.TotalHours) & "=" & Résultat & "]"
         If My.Settings.Log = True Then
             System.IO.File.AppendAllText(My.Settings.FicLog, Résultat & vbCrLf)
         End If

@@ -247,7 +247,7 @@ Module Langues
 
         TabLang(57, 0) = "Heure"
         TabLang(57, 1) = "Hour"
-        TabLang(57, 2) = "Hoja"
+        TabLang(57, 2) = "Hora"
 
         TabLang(58, 0) = "Date"
         TabLang(58, 1) = "Date"

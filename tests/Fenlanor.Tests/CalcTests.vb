@@ -28,7 +28,9 @@ Public Class CalcTests
         With Cal
             Run(Sub() .OpDec.PerformClick())
             Touches(.Bt2, .BtSep, .Bt5, .BtMulti, .Bt3, .BtEgale, .Bt1, .BtPlus, .Bt0, .BtSep, .Bt2, .Bt5, .BtEgale)
-            Assert.Equal({"2.5 x 3 = 7.5", "1 + 0.25 = 1.25"}, Lignes(Cal))
+            ' A second separator adds nothing, and a trailing one reads as ".0".
+            Touches(.Bt1, .BtSep, .Bt5, .BtSep, .Bt2, .BtPlus, .Bt1, .BtEgale, .Bt2, .BtSep, .BtPlus, .Bt1, .BtEgale)
+            Assert.Equal({"2.5 x 3 = 7.5", "1 + 0.25 = 1.25", "1.52 + 1 = 2.52", "2.0 + 1 = 3"}, Lignes(Cal))
             Run(Sub() .OpHHMM.PerformClick())
             Assert.Equal("0h00", Run(Function() .TbAff.Text))
             Assert.True(Run(Function() .BtDurée.Enabled AndAlso .TbMin.Visible))
@@ -82,7 +84,9 @@ Public Class CalcTests
             Touches(.Bt1, .BtSep, .Bt3, .Bt0, .BtPM)
             Assert.Equal("-1h30", Run(Function() .TbAff.Text))
             Touches(.BtPlus, .Bt2, .BtEgale, .Bt5, .BtDiv, .Bt0, .BtEgale)
-            Assert.Equal({"-01h30 + 02h00 = 00h30", "Div. par zéro impossible!"}, Lignes(Cal))
+            ' A single minute digit is padded without losing the sign.
+            Touches(.Bt1, .BtSep, .Bt3, .BtPM, .BtPlus, .Bt1, .BtEgale)
+            Assert.Equal({"-01h30 + 02h00 = 00h30", "Div. par zéro impossible!", "-01h30 + 01h00 = -00h30"}, Lignes(Cal))
         End With
     End Sub
 

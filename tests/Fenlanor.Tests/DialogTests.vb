@@ -25,6 +25,13 @@ Public Class DialogTests
             Run(Sub() .BtEgale.PerformClick())
             Assert.Equal("04h00", Run(Function() .LabDurée.Text))
             Assert.True(Run(Function() .Lab24h.Visible))
+            ' A start typed after =, with no click, disables Ok, and = compares it with the end as typed.
+            Heure(.HeureDebutMask, "01:00", .BtEgale)
+            Assert.False(Run(Function() .BtOk.Enabled))
+            Run(Sub() .BtEgale.PerformClick())
+            Assert.Equal("01h00", Run(Function() .LabDurée.Text))
+            Heure(.HeureDebutMask, "22:00", .BtEgale)
+            Run(Sub() .BtEgale.PerformClick())
             Run(Sub() .BtOk.PerformClick())
         End With
         Assert.Equal("04h00", Run(Function() Cal.TbAff.Text))
@@ -59,6 +66,31 @@ Public Class DialogTests
         End With
         Assert.Equal("26h30", Run(Function() Cal.TbAff.Text))
         Assert.Equal("[14/03/2026 08h00=>15/03/2026 10h30=26h30]", Run(Function() Cal.Durée))
+    End Sub
+
+    <Fact>
+    Public Sub Dates_tab_takes_its_own_times_under_a_month_first_culture()
+        Dim Cal = Calculatrice()
+        ' The UI thread runs each action with the culture of the test thread that sends it.
+        Dim Avant = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            With Durée(Cal)
+                Heure(.HeureDebutMask, "22:00", .HeureFinMask)
+                Run(Sub()
+                        .TabDate.SelectedIndex = 1
+                        .DTP1.Value = #3/14/2026#
+                        .DTP2.Value = #3/15/2026#
+                    End Sub)
+                Heure(.HeureFinMaskDH, "10:30", .BtEgaleDH)
+                Run(Sub() .BtEgaleDH.PerformClick())
+                Assert.Equal("34h30", Run(Function() .LabDuréeDH.Text))
+                Run(Sub() .BtOkDH.PerformClick())
+            End With
+            Assert.Equal("[3/14/2026 00h00=>3/15/2026 10h30=34h30]", Run(Function() Cal.Durée))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Avant
+        End Try
     End Sub
 
     <Fact>

@@ -71,6 +71,21 @@ Public Class LogTests
             Run(Sub() .BtNul.PerformClick())
         End With
         Assert.False(Settings.Log Or Run(Function() Cal.CbLog.Checked))
+
+        ' A bare file name is created in the current folder.
+        Dim Ici = IO.Directory.GetCurrentDirectory()
+        IO.Directory.SetCurrentDirectory(IO.Path.GetDirectoryName(Journal))
+        Try
+            With Fichier(Cal)
+                Run(Sub() .TbChem.Text = "nouveau.txt")
+                Post(Sub() .BtOk.PerformClick())
+                Boite(DialogResult.Yes)
+            End With
+        Finally
+            IO.Directory.SetCurrentDirectory(Ici)
+        End Try
+        Assert.True(Settings.Log)
+        Assert.True(IO.File.Exists(IO.Path.Combine(IO.Path.GetDirectoryName(Journal), "nouveau.txt")))
     End Sub
 
 End Class
