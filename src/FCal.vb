@@ -223,8 +223,7 @@ Public Class FCal
                     Quest = CMessageBoxES.Show(Langues.TabLang(54, My.Settings.Langue), "FENLANOR", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
             End Select
 
-            ' 6 is DialogResult.Yes.
-            If Quest = 6 Then
+            If Quest = DialogResult.Yes Then
                 LbList.Items.Clear()
                 LeTexte = ""
             End If
@@ -321,8 +320,6 @@ Public Class FCal
         TbMin.Text = Int(Tempo) * 60 + Val(C)
         Tempo = Int(Tempo) + ConvCent(Tempo)
         TbHCent.Text = Format(Val(Tempo), "0.00")
-        C = TbMM.Text
-        If Len(TbMM.Text) = 1 Then C = TbMM.Text & "0"
         ' The values above were worked out from the absolute value, so the sign is added back
         ' here.
         If InStr(TbAff.Text, "-") > 0 Then
@@ -372,7 +369,7 @@ Public Class FCal
                 TbAff.Text = TbHH.Text & "h" & TbMM.Text
                 ' Minutes that are zero or above 59 after the edit are reset to "h00", with the
                 ' caret placed before the "h".
-                If Not Val(MaTab(1)) <> 0 = True Or Val(MaTab(1)) > 59 Then
+                If Val(MaTab(1)) = 0 Or Val(MaTab(1)) > 59 Then
                     TbMM.Text = ""
                     TbAff.Text = TbHH.Text & "h00"
                     TbAff.SelectionStart = InStr(TbAff.Text, "h") - 1

@@ -60,9 +60,8 @@ Public Class FFichier
                 Case 2 'Espagnol
                     Rep = CMessageBoxES.Show("¡El fichero bajo " & TbChem.Text & " no existe! ¿Desea crearlo?", "Fichero Log", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             End Select
-            ' 6 is the value of DialogResult.Yes. If Langue is not 0, 1 or 2, Rep stays 0 and the
-            ' answer counts as No.
-            If Rep = 6 Then
+            ' If Langue is not 0, 1 or 2, Rep stays 0 and the answer counts as No.
+            If Rep = DialogResult.Yes Then
                 ' Vérification du chemin d'accès
                 Repertoire = Split(TbChem.Text, "\")
                 ' The loop stops before the last part, so only the folder is rebuilt, e.g.
