@@ -17,7 +17,7 @@ Public Class CSysMsgBoxHookEN
 	Private Const ID_BUT_NO As Integer = 7
 
 	Private Const BUT_OK As String = "OK"
-	Private Const BUT_CANCLE As String = "CANCEL"
+	Private Const BUT_CANCEL As String = "CANCEL"
 	Private Const BUT_ABORT As String = "ABORT"
 	Private Const BUT_RETRY As String = "RETRY"
 	Private Const BUT_IGNORE As String = "IGNORE"
@@ -71,7 +71,7 @@ Public Class CSysMsgBoxHookEN
 			' Setting an ID the dialog lacks does nothing, so all seven labels can be set whatever
 			' the button set.
 			SetDlgItemText(wParam, ID_BUT_OK, BUT_OK)
-			SetDlgItemText(wParam, ID_BUT_CANCEL, BUT_CANCLE)
+			SetDlgItemText(wParam, ID_BUT_CANCEL, BUT_CANCEL)
 			SetDlgItemText(wParam, ID_BUT_ABORT, BUT_ABORT)
 			SetDlgItemText(wParam, ID_BUT_RETRY, BUT_RETRY)
 			SetDlgItemText(wParam, ID_BUT_IGNORE, BUT_IGNORE)
