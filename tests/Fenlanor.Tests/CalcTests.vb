@@ -1,4 +1,4 @@
-''' <summary>Jobs 6, 7 and 8: the calculator's keys, its two modes and its editing keys.</summary>
+''' <summary>The calculator's keys, its two modes and its editing keys.</summary>
 Public Class CalcTests
 
     <Fact>

@@ -1,4 +1,4 @@
-''' <summary>Jobs 9, 10, 13 and 14: the duration and title windows, information, quitting.</summary>
+''' <summary>The duration and title windows, information, quitting.</summary>
 Public Class DialogTests
 
     Private Function Durée(ByVal Cal As Global.Fenlanor.FCal) As Global.Fenlanor.FTemps

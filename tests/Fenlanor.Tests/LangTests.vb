@@ -1,4 +1,4 @@
-''' <summary>Job 4: the language window, from the start window and from the calculator.</summary>
+''' <summary>The language window, from the start window and from the calculator.</summary>
 Public Class LangTests
 
     <Fact>

@@ -1,4 +1,4 @@
-''' <summary>Job 11: the log file chosen in FFichier and what the calculator appends to it.</summary>
+''' <summary>The log file chosen in FFichier and what the calculator appends to it.</summary>
 Public Class LogTests
 
     Private Function Fichier(ByVal Cal As Global.Fenlanor.FCal) As Global.Fenlanor.FFichier

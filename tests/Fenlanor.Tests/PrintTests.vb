@@ -1,4 +1,4 @@
-''' <summary>Job 12: printing the list through FImp on the stand-in printer (CUPS, cups-pdf).</summary>
+''' <summary>Printing the list through FImp on the stand-in printer (CUPS, cups-pdf).</summary>
 Public Class PrintTests
 
     Private Function Impression(ByVal Cal As Global.Fenlanor.FCal) As Global.Fenlanor.FImp

@@ -1,4 +1,4 @@
-''' <summary>Jobs 1, 2, 3, 5 and 15: the start window, the trial, the activation key, the links, the key generator.</summary>
+''' <summary>The start window, the trial, the activation key, the links, the key generator.</summary>
 Public Class StartTests
 
     <Fact>
@@ -77,9 +77,16 @@ Public Class StartTests
         Dim Exe As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Global.Fenlanor.FClé).Assembly.Location), "Fenlanor.exe")
         Using Programme = Diagnostics.Process.Start("mono", """" & Exe & """")
             Try
-                Dim Recherche = Diagnostics.Process.Start(New ProcessStartInfo("xdotool", "search --sync --name ""d'activation FENLANOR""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Assert.True(Recherche.WaitForExit(60000))
-                Assert.NotEqual("", Recherche.StandardOutput.ReadToEnd().Trim())
+                ' Searched again until found: a search fails whenever a window closes while it runs.
+                Dim Fenetres As String = ""
+                Dim Fin As Date = Now.AddSeconds(60)
+                Do While Fenetres = "" AndAlso Now < Fin
+                    Threading.Thread.Sleep(200)
+                    Using Recherche = Diagnostics.Process.Start(New ProcessStartInfo("xdotool", "search --name ""d'activation FENLANOR""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                        Fenetres = Recherche.StandardOutput.ReadToEnd().Trim()
+                    End Using
+                Loop
+                Assert.NotEqual("", Fenetres)
                 Assert.False(Programme.HasExited)
             Finally
                 Programme.Kill()
